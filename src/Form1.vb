@@ -200,8 +200,13 @@ Public Class Form1
         MsgBox("The hex value (" & Clipboard.GetText() & ") has been copied to your clipboard", MsgBoxStyle.Information, "Hex Converter")
     End Sub
 
-    Private Sub Form1_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
+    Private Sub Form1_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested, _
+        txtR.HelpRequested, hmtR.HelpRequested, txtG.HelpRequested, hmtG.HelpRequested, txtB.HelpRequested, hmtB.HelpRequested, _
+        TBred.HelpRequested, TBgreen.HelpRequested, TBblue.HelpRequested, CheckBox1.HelpRequested, btnCopy.HelpRequested, rgbC.HelpRequested, _
+        txtConv.HelpRequested, btnConvert.HelpRequested, txtHex.HelpRequested, CheckBox2.HelpRequested, Button1.HelpRequested, Button2.HelpRequested
         ' F1 shows the same help text as the Help button.
+        ' Mono raises HelpRequested on the focused control alone and does not pass it up to the
+        ' form, so each control that can hold the focus hands it on here.
         Button2.PerformClick()
     End Sub
 
