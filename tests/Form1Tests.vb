@@ -16,7 +16,7 @@ Public Class Form1Tests
 
     ''' <summary>
     ''' Runs a step and returns the caption and text of the message box that it opens, which is
-    ''' closed, or "" when it opens none.
+    ''' closed, or "" when it opens none. Mono's message box keeps its text in msgbox_text.
     ''' </summary>
     Private Function Box(ByVal stepToRun As Action) As String
         Dim seen As String = ""
