@@ -52,13 +52,13 @@ Public Class Form1
         On Error GoTo idiotnumb
         Dim rgbColor As Color
 
-        If Not IsNumeric(txtR.Text) And IsNumeric(txtG.Text) And IsNumeric(txtB.Text) Then
+        ' Like idiotnumb, this stays silent while the form is not yet shown.
+        If Visible And Not (IsNumeric(txtR.Text) And IsNumeric(txtG.Text) And IsNumeric(txtB.Text)) Then
             MsgBox("Make sure your values are numbers", MsgBoxStyle.Critical, "Conversion Error")
             Exit Sub
         End If
 
-        ' With late binding the text is converted to a number for the comparison. Text that does
-        ' not convert raises an error and goes to idiotnumb.
+        ' With late binding the text is converted to a number for the comparison.
         If txtR.Text > 255 Or txtG.Text > 255 Or txtB.Text > 255 Then
             MsgBox("Make sure your RGB values are from 0 to 255", MsgBoxStyle.Critical, "Conversion Error")
             Exit Sub
@@ -156,6 +156,8 @@ Public Class Form1
     End Sub
 
     Private Sub btnCopy_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCopy.Click
+        ' Text that Hex cannot convert, such as an empty box, jumps to idiotnumb.
+        On Error GoTo idiotnumb
         Clipboard.Clear()
         ' The clipboard gets the same digits as the display without spaces, so 40, 150, 255 copies
         ' as "2896FF" or, swapped, "FF9628".
@@ -198,6 +200,9 @@ Public Class Form1
         End If
         ' The message reads the text back from the clipboard to show what was copied.
         MsgBox("The hex value (" & Clipboard.GetText() & ") has been copied to your clipboard", MsgBoxStyle.Information, "Hex Converter")
+        Exit Sub
+        idiotnumb:
+        MsgBox("Make sure all of your values are integers from 0 - 255.")
     End Sub
 
     Private Sub Form1_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested, _

@@ -83,6 +83,8 @@ Public Class Form1Tests
         form.CheckBox1.Checked = True
         Box(AddressOf form.btnCopy.PerformClick)
         Assert.Equal("FF9605", Clipboard.GetText())
+        Box(Sub() form.txtG.Text = "")
+        Assert.Equal("RGBHCv2: Make sure all of your values are integers from 0 - 255.", Box(AddressOf form.btnCopy.PerformClick))
     End Sub
 
     <Fact>
@@ -119,8 +121,7 @@ Public Class Form1Tests
     <Theory>
     <InlineData("txtG", "256", "Conversion Error: Make sure your RGB values are from 0 to 255")>
     <InlineData("txtB", "-1", "Conversion Error: Make sure your RGB values are from 0 to 255")>
-    <InlineData("txtR", "abc", "Conversion Error: Make sure your values are numbers")>
-    <InlineData("txtG", "", "RGBHCv2: Make sure all of your values are integers from 0 - 255.")>
+    <InlineData("txtG", "", "Conversion Error: Make sure your values are numbers")>
     Public Sub BadRgbValueShowsItsMessageAndKeepsTheHex(ByVal boxName As String, ByVal text As String, ByVal message As String)
         Assert.Equal(message, Box(Sub() form.Controls(boxName).Text = text))
         Assert.Equal("28 96 FF", form.txtRGBHex.Text)
