@@ -99,22 +99,22 @@ Public Class Form1
             End If
         Else
             ' The swapped order writes blue first, so 40, 150, 255 gives "FF 96 28".
-            If Len(Hex(CDec(txtR.Text))) = 1 And Len(Hex(CDec(txtG.Text))) = 1 And Len(Hex(CDec(txtB.Text))) = 1 Then
-                txtRGBHex.Text = "0" & Hex(CDec(txtB.Text)) & " 0" & Hex(CDec(txtG.Text)) & " 0" & Hex(txtR.Text)
-            ElseIf Len(Hex(CDec(txtB.Text))) = 1 And Len(Hex(CDec(txtG.Text))) = 1 Then
-                txtRGBHex.Text = "0" & Hex(CDec(txtB.Text)) & " 0" & Hex(CDec(txtG.Text)) & " " & Hex(CDec(txtR.Text))
-            ElseIf Len(Hex(CDec(txtR.Text))) = 1 And Len(Hex(txtB.Text)) = 1 Then
-                txtRGBHex.Text = "0" & Hex(CDec(txtB.Text)) & " " & Hex(CDec(txtG.Text)) & " 0" & Hex(CDec(txtR.Text))
-            ElseIf Len(Hex(CDec(txtG.Text))) = 1 And Len(Hex(CDec(txtR.Text))) = 1 Then
-                txtRGBHex.Text = Hex(CDec(txtB.Text)) & " 0" & Hex(CDec(txtG.Text)) & " 0" & Hex(CDec(txtR.Text))
-            ElseIf Len(Hex(CDec(txtB.Text))) = 1 Then
-                txtRGBHex.Text = "0" & Hex(CDec(txtB.Text)) & " " & Hex(CDec(txtG.Text)) & " " & Hex(CDec(txtR.Text))
-            ElseIf Len(Hex(CDec(txtG.Text))) = 1 Then
-                txtRGBHex.Text = Hex(CDec(txtB.Text)) & " 0" & Hex(CDec(txtG.Text)) & " " & Hex(CDec(txtR.Text))
-            ElseIf Len(Hex(CDec(txtR.Text))) = 1 Then
-                txtRGBHex.Text = Hex(CDec(txtB.Text)) & " " & Hex(CDec(txtG.Text)) & " 0" & Hex(CDec(txtR.Text))
+            If Len(Hex(txtR.Text)) = 1 And Len(Hex(txtG.Text)) = 1 And Len(Hex(txtB.Text)) = 1 Then
+                txtRGBHex.Text = "0" & Hex(txtB.Text) & " 0" & Hex(txtG.Text) & " 0" & Hex(txtR.Text)
+            ElseIf Len(Hex(txtB.Text)) = 1 And Len(Hex(txtG.Text)) = 1 Then
+                txtRGBHex.Text = "0" & Hex(txtB.Text) & " 0" & Hex(txtG.Text) & " " & Hex(txtR.Text)
+            ElseIf Len(Hex(txtR.Text)) = 1 And Len(Hex(txtB.Text)) = 1 Then
+                txtRGBHex.Text = "0" & Hex(txtB.Text) & " " & Hex(txtG.Text) & " 0" & Hex(txtR.Text)
+            ElseIf Len(Hex(txtG.Text)) = 1 And Len(Hex(txtR.Text)) = 1 Then
+                txtRGBHex.Text = Hex(txtB.Text) & " 0" & Hex(txtG.Text) & " 0" & Hex(txtR.Text)
+            ElseIf Len(Hex(txtB.Text)) = 1 Then
+                txtRGBHex.Text = "0" & Hex(txtB.Text) & " " & Hex(txtG.Text) & " " & Hex(txtR.Text)
+            ElseIf Len(Hex(txtG.Text)) = 1 Then
+                txtRGBHex.Text = Hex(txtB.Text) & " 0" & Hex(txtG.Text) & " " & Hex(txtR.Text)
+            ElseIf Len(Hex(txtR.Text)) = 1 Then
+                txtRGBHex.Text = Hex(txtB.Text) & " " & Hex(txtG.Text) & " 0" & Hex(txtR.Text)
             Else
-                txtRGBHex.Text = Hex(CDec(txtB.Text)) & " " & Hex(CDec(txtG.Text)) & " " & Hex(CDec(txtR.Text))
+                txtRGBHex.Text = Hex(txtB.Text) & " " & Hex(txtG.Text) & " " & Hex(txtR.Text)
             End If
         End If
         ' Zeroing first means a failed conversion below leaves 0 here rather than the values from
