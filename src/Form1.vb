@@ -50,7 +50,6 @@ Public Class Form1
         ' Any runtime error below, such as text that will not convert or FromArgb rejecting a
         ' value, jumps to idiotnumb.
         On Error GoTo idiotnumb
-        Dim rgbColor As Color
 
         ' Like idiotnumb, this stays silent while the form is not yet shown.
         If Visible And Not (IsNumeric(txtR.Text) And IsNumeric(txtG.Text) And IsNumeric(txtB.Text)) Then
@@ -130,8 +129,7 @@ Public Class Form1
         hmtB.Text = CInt(txtB.Text) / 255.0
 
 
-        rgbColor = Color.FromArgb(txtR.Text, txtG.Text, txtB.Text)
-        PictureBox1.BackColor = rgbColor
+        PictureBox1.BackColor = Color.FromArgb(txtR.Text, txtG.Text, txtB.Text)
 
         Exit Sub
         idiotnumb:
